@@ -368,6 +368,8 @@ Partial Class FrontDesk_PatientAppointment
             Response.Output.Write(sw.ToString())
             Response.Flush()
             Response.[End]()
+        Catch ex As System.Threading.ThreadAbortException
+            Throw
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try

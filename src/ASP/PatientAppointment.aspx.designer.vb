@@ -1161,7 +1161,7 @@ Public Class frontdesk_patientappointment_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControl__control64() As BoundField
         Dim field As New BoundField()
-        field.DataField = "BOOKINGDAET"
+        field.DataField = "BOOKINGDATE"
         field.HeaderText = "Booking Time"
         field.HeaderStyle.HorizontalAlign = HorizontalAlign.Left
         field.ItemStyle.HorizontalAlign = HorizontalAlign.Left
