@@ -22,7 +22,11 @@ PGPASSWORD=frontdesk psql -v ON_ERROR_STOP=1 -q -h 127.0.0.1 -U frontdesk -d fro
 
 # The site: src/ with bin/App.dll.
 dotnet build src/App.vbproj -nologo -v q
-for pid in "$RUN"/*.pid; do [ -f "$pid" ] && kill "$(cat "$pid")" 2>/dev/null; rm -f "$pid"; done
+for pid in "$RUN"/*.pid; do
+    [ -f "$pid" ] || continue
+    kill "$(cat "$pid")" 2>/dev/null || true
+    rm -f "$pid"
+done
 sleep 1
 nohup fastcgi-mono-server4 /applications=/:"$ROOT/src" /socket=tcp:127.0.0.1:$FCGI_PORT \
     > "$RUN/fastcgi.log" 2>&1 &
@@ -31,5 +35,5 @@ sed -e "s|@PORT@|$PORT|; s|@FCGI_PORT@|$FCGI_PORT|; s|@SITE@|$ROOT/src|; s|@RUN@
 nginx -c "$RUN/nginx.conf"
 
 URL=http://127.0.0.1:$PORT/FrontDesk/PatientAppointment.aspx
-for _ in $(seq 60); do curl -s -o /dev/null "$URL" && break; sleep 1; done
+for _ in $(seq 60); do curl -sf -o /dev/null "$URL" && break; sleep 1; done
 echo "The page: $URL"

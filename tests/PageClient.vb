@@ -1,10 +1,5 @@
-Imports System.IO
-Imports System.Net
-Imports System.Text
-Imports System.Text.RegularExpressions
-
 ' Opens the appointment page on the started site and posts its form as the browser does:
-' partialPostback postbacks of UpdatePanel1 through the ScriptManager, or full ones.
+' partial postbacks of UpdatePanel1 through the ScriptManager, or full ones.
 Public Class PageClient
     Public Shared ReadOnly Address As String =
         If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080") & "/FrontDesk/PatientAppointment.aspx"

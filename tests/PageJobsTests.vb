@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 ' Each of the page's jobs as a user runs it: the form posted to the started site as the browser posts it.
 Public Class PageJobsTests
     Private Shared Function Day(offset As Integer) As String

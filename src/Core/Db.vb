@@ -1,5 +1,3 @@
-Imports System.Configuration
-Imports System.Data
 Imports Npgsql
 
 Namespace Cylaza.Mediware.CAS.Core

@@ -1,4 +1,3 @@
-Imports System.Data
 Imports Npgsql
 
 Namespace Cylaza.Mediware.CAS.Core

@@ -1,8 +1,3 @@
-Imports System.Configuration
-Imports System.Globalization
-Imports System.IO
-Imports System.Web.UI
-
 Namespace Cylaza.Mediware.CAS.Core
     Public Class GenFunction
         ''' <summary>Registers script to run in the browser after a full or a partial postback:

@@ -1,4 +1,3 @@
-Imports System.Data
 Imports Cylaza.Mediware.CAS.Domain
 
 Namespace Cylaza.Mediware.CAS.Core

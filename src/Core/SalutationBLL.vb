@@ -1,5 +1,3 @@
-Imports System.Data
-
 Namespace Cylaza.Mediware.CAS.Core
     Public Class SalutationBLL
         ''' <summary>The salutations, columns SaCode and SaAlias.</summary>
