@@ -14,7 +14,7 @@ Public Class BrowserTests
                             Try
                                 Return driver.FindElement(By.Id(id)).Displayed
                             Catch ex As StaleElementReferenceException
-                                Return Nothing
+                                Return False
                             End Try
                         End Function
             Dim waitFor = Sub(id As String, visible As Boolean)

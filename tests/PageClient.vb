@@ -15,7 +15,7 @@ Public Class PageClient
         Return html
     End Function
 
-    ' Posts the form's fields with target as the control that posted back; a partialPostback postback
+    ' Posts the form's fields with target as the control that posted back; a partial postback
     ' answers with the delta's parts (type, id, content), a full one with one part: the body.
     Public Function Post(target As String, fields As IDictionary(Of String, String), Optional argument As String = "",
                          Optional partialPostback As Boolean = True) As List(Of String())
@@ -46,7 +46,7 @@ Public Class PageClient
         Return parts
     End Function
 
-    ' The scripts the page registered, in order, from a partialPostback postback's parts.
+    ' The scripts the page registered, in order, from a partial postback's parts.
     Public Shared Function Scripts(parts As List(Of String())) As String
         Return String.Join(vbLf, parts.Where(Function(p) p(0).StartsWith("script")).Select(Function(p) p(2)))
     End Function
