@@ -78,9 +78,13 @@ Partial Class FrontDesk_PatientAppointment
         Dim fromDate As Date = DateAdd(DateInterval.Day, -7, toDate)
         Dim dStatus As Boolean
 
-        dStatus = _genFun.ConvertToDate(txtFrmAppt.Value, dtfrom, "dd/MM/yyyy")
-        dStatus = _genFun.ConvertToDate(txtToAppt.Value, dtTo, "dd/MM/yyyy")
-        dStatus = _genFun.ConvertToDate(txtBokDate.Value, dtBokDate, "dd/MM/yyyy")
+        dStatus = _genFun.ConvertToDate(txtFrmAppt.Value, dtfrom, "dd/MM/yyyy") Or txtFrmAppt.Value.Trim.Length = 0
+        dStatus = dStatus And (_genFun.ConvertToDate(txtToAppt.Value, dtTo, "dd/MM/yyyy") Or txtToAppt.Value.Trim.Length = 0)
+        dStatus = dStatus And (_genFun.ConvertToDate(txtBokDate.Value, dtBokDate, "dd/MM/yyyy") Or txtBokDate.Value.Trim.Length = 0)
+        If dStatus = False Then
+            _genFun.RunScript(Me, "ShowError('Warning','Please enter dates as dd/MM/yyyy');", False)
+            Exit Sub
+        End If
         Dim sDoctorCode As String = cmbDoctor.Value
 
         Try
@@ -91,7 +95,7 @@ Partial Class FrontDesk_PatientAppointment
 
                 txtPId.Value = objPatientVisitationNew.PatientNumberConvert(txtPId.Value.Trim)
 
-                _genFun.RunScript(Me, "$('#txtPatientID').val('" & txtPId.Value & "')", False)
+                _genFun.RunScript(Me, "$('#txtPatientID').val('" & HttpUtility.JavaScriptStringEncode(txtPId.Value) & "')", False)
                 appnoCondition = "AND A.PT_NO= '" & (txtPId.Value.Trim).ToUpper.Replace("'", "") & "'  "
             End If
 

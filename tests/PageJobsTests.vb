@@ -64,6 +64,7 @@ Public Class PageJobsTests
     <InlineData("txtFrmAppt", "-1", "txtToAppt", "-3", "Appointment from date should be less than appointment to date.")>
     <InlineData("txtToAppt", "-3", "", "", "Please select a valid from date ")>
     <InlineData("txtPtName", "nobody", "", "", "No patient found in given criteria")>
+    <InlineData("txtPId", "42'", "", "", "No patient found in given criteria")>
     <InlineData("txtBokDate", "-30", "", "", "No patient found for current booking date")>
     Public Sub Search_warns(field1 As String, value1 As String, field2 As String, value2 As String, warning As String)
         If field1.Contains("Appt") OrElse field1.Contains("Dat") Then value1 = Day(CInt(value1))
@@ -72,6 +73,8 @@ Public Class PageJobsTests
         client.Open()
         Dim parts = client.Post("btnAppoinmentSearch", Form(field1, value1, field2, value2))
         Assert.Contains("ShowError('Warning','" & warning & "');", PageClient.Scripts(parts))
+        ' What was typed comes back inside a closed script string.
+        Assert.DoesNotMatch("\.val\('[^']*'[^)]", PageClient.Scripts(parts))
         Assert.Empty(PageClient.Rows(PageClient.Panel(parts)))
     End Sub
 
