@@ -364,13 +364,13 @@ Partial Public Class FrontDesk_PatientAppointment
     Protected WithEvents divdemmy As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
     '''<summary>
-    '''grdDummyÄppinmentSearch control.
+    '''grdDummyAppoinmentSearch control.
     '''</summary>
     '''<remarks>
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents grdDummyÄppinmentSearch As Global.System.Web.UI.WebControls.GridView
+    Protected WithEvents grdDummyAppoinmentSearch As Global.System.Web.UI.WebControls.GridView
 
     '''<summary>
     '''frmPatientSearch control.

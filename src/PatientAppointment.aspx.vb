@@ -165,8 +165,8 @@ Partial Class FrontDesk_PatientAppointment
             If IsNothing(dtPatientInfo) Then
                 grdAppoinment.DataSource = Nothing
                 grdAppoinment.DataBind()
-                grdDummyÄppinmentSearch.DataSource = Nothing
-                grdDummyÄppinmentSearch.DataBind()
+                grdDummyAppoinmentSearch.DataSource = Nothing
+                grdDummyAppoinmentSearch.DataBind()
                 btnDiv.Visible = False
                 _genFun.RunScript(Me, "$('#PatientSearch').show();$('#ColumnDiv').hide();", True)
                 _genFun.RunScript(Me, "$('#SearchListDiv').hide();", True)
@@ -199,8 +199,8 @@ Partial Class FrontDesk_PatientAppointment
                     grdAppoinment.DataSource = dtPatientInfo
                     grdAppoinment.DataBind()
                     ''////new row search grid
-                    grdDummyÄppinmentSearch.DataSource = dtPatientInfo
-                    grdDummyÄppinmentSearch.DataBind()
+                    grdDummyAppoinmentSearch.DataSource = dtPatientInfo
+                    grdDummyAppoinmentSearch.DataBind()
                     btnDiv.Visible = True
                     btnClear.Disabled = True
 
@@ -223,8 +223,8 @@ Partial Class FrontDesk_PatientAppointment
         grdAppoinment.DataSource = Nothing
         grdAppoinment.DataBind()
 
-        grdDummyÄppinmentSearch.DataSource = Nothing
-        grdDummyÄppinmentSearch.DataBind()
+        grdDummyAppoinmentSearch.DataSource = Nothing
+        grdDummyAppoinmentSearch.DataBind()
         txtAddress.Value = ""
         txtBokDate.Value = ""
         txtFrmAppt.Value = ""
@@ -271,7 +271,7 @@ Partial Class FrontDesk_PatientAppointment
 
     Protected Sub grdAppoinment_PageIndexChanging(sender As Object, e As GridViewPageEventArgs) Handles grdAppoinment.PageIndexChanging
         grdAppoinment.PageIndex = e.NewPageIndex
-        grdDummyÄppinmentSearch.PageIndex = e.NewPageIndex
+        grdDummyAppoinmentSearch.PageIndex = e.NewPageIndex
         AppointmentSearch()
     End Sub
 

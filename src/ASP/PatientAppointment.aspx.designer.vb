@@ -1244,11 +1244,11 @@ Public Class frontdesk_patientappointment_aspx
     End Sub
 
     <DebuggerNonUserCode()>
-    Private Function __BuildControlgrdDummyÄppinmentSearch() As GridView
+    Private Function __BuildControlgrdDummyAppoinmentSearch() As GridView
         Dim ctrl As New GridView()
-        Me.grdDummyÄppinmentSearch = ctrl
+        Me.grdDummyAppoinmentSearch = ctrl
         ctrl.ApplyStyleSheetSkin(Me)
-        ctrl.ID = "grdDummyÄppinmentSearch"
+        ctrl.ID = "grdDummyAppoinmentSearch"
         ctrl.CssClass = "CommonTable dataTable"
         ctrl.BorderStyle = BorderStyle.None
         ctrl.CellSpacing = 0
@@ -1283,7 +1283,7 @@ Public Class frontdesk_patientappointment_aspx
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        "))
         parser.AddParsedSubObject(Me.__BuildControldivdemmy())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    </div>" & vbCrLf & "    "))
-        parser.AddParsedSubObject(Me.__BuildControlgrdDummyÄppinmentSearch())
+        parser.AddParsedSubObject(Me.__BuildControlgrdDummyAppoinmentSearch())
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
         Return ctrl
     End Function
