@@ -371,7 +371,7 @@ Partial Class FrontDesk_PatientAppointment
 
             Response.Output.Write(sw.ToString())
             Response.Flush()
-            Response.[End]()
+            Response.End()
         Catch ex As System.Threading.ThreadAbortException
             Throw
         Catch ex As Exception
