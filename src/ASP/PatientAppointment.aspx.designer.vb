@@ -311,9 +311,8 @@ Public Class frontdesk_patientappointment_aspx
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control9(ByVal __ctrl As Control)
-        Dim literal As DataBoundLiteralControl = Me.__BuildControl__control10()
         Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
-        parser.AddParsedSubObject(literal)
+        parser.AddParsedSubObject(Me.__BuildControl__control10())
     End Sub
 
     <DebuggerNonUserCode()>
@@ -346,7 +345,6 @@ Public Class frontdesk_patientappointment_aspx
 
     Public Sub __DataBinding__control14(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As Label = CType(sender, Label)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Text = Convert.ToString(Me.Eval("Salutation").ToString().Replace(".", "") & ". " & Me.Eval("PtFullName"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -401,16 +399,14 @@ Public Class frontdesk_patientappointment_aspx
 
     Public Sub __DataBind__control20(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         Dim address As String = Me.Eval("ADDRESS").ToString().Trim()
-        target.SetDataBoundString(0, Convert.ToString(address.TrimEnd(","c), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, address.TrimEnd(","c))
     End Sub
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control19(ByVal __ctrl As Control)
-        Dim literal As DataBoundLiteralControl = Me.__BuildControl__control20()
         Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
-        parser.AddParsedSubObject(literal)
+        parser.AddParsedSubObject(Me.__BuildControl__control20())
     End Sub
 
     <DebuggerNonUserCode()>
@@ -466,7 +462,6 @@ Public Class frontdesk_patientappointment_aspx
 
     Public Sub __DataBinding__control27(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As Label = CType(sender, Label)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Text = Convert.ToString("Dr. " & Me.Eval("DOCTORNAME"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -995,9 +990,8 @@ Public Class frontdesk_patientappointment_aspx
 
     <DebuggerNonUserCode()>
     Private Sub __BuildControl__control46(ByVal __ctrl As Control)
-        Dim literal As DataBoundLiteralControl = Me.__BuildControl__control47()
         Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
-        parser.AddParsedSubObject(literal)
+        parser.AddParsedSubObject(Me.__BuildControl__control47())
     End Sub
 
     <DebuggerNonUserCode()>
@@ -1030,7 +1024,6 @@ Public Class frontdesk_patientappointment_aspx
 
     Public Sub __DataBinding__control51(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As Label = CType(sender, Label)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Text = Convert.ToString(Me.Eval("PtFullName"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -1125,7 +1118,6 @@ Public Class frontdesk_patientappointment_aspx
 
     Public Sub __DataBinding__control61(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As Label = CType(sender, Label)
-        Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
         target.Text = Convert.ToString("Dr. " & Me.Eval("DOCTORNAME"), CultureInfo.CurrentCulture)
     End Sub
 
